@@ -141,7 +141,7 @@ Public Class Form1
         Else
             'ファイルが存在しないとき
             Dim NewXDoc As XDocument = New XDocument(
-            <configuration>
+            <configration>
                 <SETTING>
                     <counttime><%= nowTime %></counttime>
                     <logoutmode><%= logoutMode %></logoutmode>
@@ -155,7 +155,7 @@ Public Class Form1
                     <beforetext><%= beginStr %></beforetext>
                     <aftertext><%= afterStr %></aftertext>
                 </TEXT>
-            </configuration>
+            </configration>
             )
             ' A new file is written only when none exists, so an existing file is never replaced
             ' here.

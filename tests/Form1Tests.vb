@@ -79,6 +79,24 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub SavedSettingsLoadBack()
+        OpenForm()
+        Find(Of NumericUpDown)("Num_counttime").Value = 90
+        Find(Of NumericUpDown)("Num_fontsize").Value = 20
+        Find(Of NumericUpDown)("Num_endwait").Value = 30
+        Find(Of TextBox)("txtBefore").Text = "あと"
+        Find(Of TextBox)("txtAfter").Text = "分で終了"
+        Find(Of TextBox)("txtEndmsg").Text = "また明日"
+        Find(Of RadioButton)("Rd_right").Checked = True
+        Find(Of RadioButton)("Rd_movable").Checked = True
+        Find(Of RadioButton)("Rd_shutdown").Checked = True
+        Click("Button3")
+        OpenForm()
+        Assert.Empty(notices)
+        Assert.Equal("90,20,30,あと,分で終了,また明日,True,True,False", Shown())
+    End Sub
+
+    <Fact>
     Public Sub SaveUpdatesExistingFileOrLeavesBadOneAsItWas()
         Dim settings = <configration>
                            <SETTING><counttime>10</counttime><logoutmode>0</logoutmode><movable>1</movable>
