@@ -119,6 +119,21 @@ Public Class Form1Tests
         Assert.Equal(before, File.ReadAllText("setting.xml"))
     End Sub
 
+    <Fact>
+    Public Sub StopEndsRunningTimerOrSaysNoneFound()
+        ' A shell starts the stand-in and waits for it: Mono names its own children otherwise, and the shell
+        ' reaps the killed stand-in. The stand-in takes its name once it runs the copy called sdtimer.
+        Dim timer = Process.Start("bash", "-c ""'" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "sdtimer") & "' & wait""")
+        Threading.SpinWait.SpinUntil(Function() Process.GetProcessesByName("sdtimer").Any(), 10000)
+        OpenForm()
+        Click("Button1")
+        Assert.Equal({"シャットダウンタイマーを停止します"}, notices)
+        Assert.True(timer.WaitForExit(10000))
+
+        Click("Button1")
+        Assert.Equal({"シャットダウンタイマーが見つかりません"}, notices)
+    End Sub
+
     ' The key that Button2 opens: the first string that Button2_Click loads (ldstr, a 0x70 token).
     Private Shared Function TimerKey() As String
         Dim method = GetType(Form1).GetMethod("Button2_Click", BindingFlags.NonPublic Or BindingFlags.Instance)
