@@ -48,7 +48,7 @@ Public Class Form1
             Try
                 Dim xdoc As XDocument = XDocument.Load("setting.xml")
                 ' Element text is converted implicitly to Integer. A missing element or
-                ' non-numeric text throws into the empty Catch, so controls after that point keep
+                ' non-numeric text throws into the Catch, which says so, and the controls keep
                 ' their designer defaults.
                 nowTime = xdoc.XPathSelectElement("/configration/SETTING/counttime").Value
                 logoutMode = xdoc.XPathSelectElement("/configration/SETTING/logoutmode").Value
@@ -85,6 +85,7 @@ Public Class Form1
                 End If
                 txtEndmsg.Text = endMSG
             Catch
+                MsgShow("XMLファイルが正常に読み取れないため、既定値を使用します。")
             End Try
         Else
             Dim MsgTxt As String
