@@ -28,7 +28,7 @@ Partial Class Form1
         Me.Num_endwait = New System.Windows.Forms.NumericUpDown()
         Me.Num_fontsize = New System.Windows.Forms.NumericUpDown()
         Me.Rd_shutdown = New System.Windows.Forms.RadioButton()
-        Me.Rd_loguot = New System.Windows.Forms.RadioButton()
+        Me.Rd_logout = New System.Windows.Forms.RadioButton()
         Me.Rd_left = New System.Windows.Forms.RadioButton()
         Me.Rd_right = New System.Windows.Forms.RadioButton()
         Me.txtBefore = New System.Windows.Forms.TextBox()
@@ -118,17 +118,17 @@ Partial Class Form1
         Me.Rd_shutdown.Text = "シャットダウン"
         Me.Rd_shutdown.UseVisualStyleBackColor = True
         '
-        'Rd_loguot
+        'Rd_logout
         '
-        Me.Rd_loguot.AutoSize = True
-        Me.Rd_loguot.Checked = True
-        Me.Rd_loguot.Location = New System.Drawing.Point(212, 23)
-        Me.Rd_loguot.Name = "Rd_loguot"
-        Me.Rd_loguot.Size = New System.Drawing.Size(103, 24)
-        Me.Rd_loguot.TabIndex = 6
-        Me.Rd_loguot.TabStop = True
-        Me.Rd_loguot.Text = "ログアウト"
-        Me.Rd_loguot.UseVisualStyleBackColor = True
+        Me.Rd_logout.AutoSize = True
+        Me.Rd_logout.Checked = True
+        Me.Rd_logout.Location = New System.Drawing.Point(212, 23)
+        Me.Rd_logout.Name = "Rd_logout"
+        Me.Rd_logout.Size = New System.Drawing.Size(103, 24)
+        Me.Rd_logout.TabIndex = 6
+        Me.Rd_logout.TabStop = True
+        Me.Rd_logout.Text = "ログアウト"
+        Me.Rd_logout.UseVisualStyleBackColor = True
         '
         'Rd_left
         '
@@ -196,7 +196,7 @@ Partial Class Form1
         'GroupBox1
         '
         Me.GroupBox1.Controls.Add(Me.Rd_shutdown)
-        Me.GroupBox1.Controls.Add(Me.Rd_loguot)
+        Me.GroupBox1.Controls.Add(Me.Rd_logout)
         Me.GroupBox1.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.GroupBox1.Location = New System.Drawing.Point(487, 217)
         Me.GroupBox1.Name = "GroupBox1"
@@ -365,7 +365,7 @@ Partial Class Form1
     Friend WithEvents Num_endwait As NumericUpDown
     Friend WithEvents Num_fontsize As NumericUpDown
     Friend WithEvents Rd_shutdown As RadioButton
-    Friend WithEvents Rd_loguot As RadioButton
+    Friend WithEvents Rd_logout As RadioButton
     Friend WithEvents Rd_left As RadioButton
     Friend WithEvents Rd_right As RadioButton
     Friend WithEvents txtBefore As TextBox

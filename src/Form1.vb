@@ -74,7 +74,7 @@ Public Class Form1
                     Rd_left.Checked = True
                 End If
                 If logoutMode = 1 Then
-                    Rd_loguot.Checked = True
+                    Rd_logout.Checked = True
                 Else
                     Rd_shutdown.Checked = True
                 End If
@@ -112,7 +112,7 @@ Public Class Form1
         Else
             movable = 0
         End If
-        If Rd_loguot.Checked = True Then
+        If Rd_logout.Checked = True Then
             logoutMode = 1
         Else
             logoutMode = 0

@@ -55,7 +55,7 @@ Public Class Form1Tests
                            Find(Of NumericUpDown)("Num_endwait").Value, Find(Of TextBox)("txtBefore").Text,
                            Find(Of TextBox)("txtAfter").Text, Find(Of TextBox)("txtEndmsg").Text,
                            Find(Of RadioButton)("Rd_right").Checked, Find(Of RadioButton)("Rd_movable").Checked,
-                           Find(Of RadioButton)("Rd_loguot").Checked)
+                           Find(Of RadioButton)("Rd_logout").Checked)
     End Function
 
     ' The values of setting.xml's elements that hold no others, in document order.
