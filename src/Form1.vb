@@ -13,9 +13,9 @@ Public Class Form1
             ' GetProcessesByName returns an empty array when no "sdtimer" process runs, so
             ' indexing (0) throws and the Catch shows the not-found message. Only the first
             ' matching process is killed, and only after the user closes the message box.
-            Dim AMP As Process = Process.GetProcessesByName("sdtimer")(0)
+            Dim timerProcess As Process = Process.GetProcessesByName("sdtimer")(0)
             MsgShow("シャットダウンタイマーを停止します")
-            AMP.Kill()
+            timerProcess.Kill()
         Catch ex As Exception
             MsgShow("シャットダウンタイマーが見つかりません")
         End Try
