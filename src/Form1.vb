@@ -26,7 +26,7 @@ Public Class Form1
         ' Opened writable because the tree deletion below needs write access; Nothing means the
         ' key does not exist.
         regKey = Registry.CurrentUser.OpenSubKey("Software\AlvaRex\ShutdownTimer", True)
-        Dim MsgTxt As Object
+        Dim MsgTxt As String
         If regKey IsNot Nothing Then
             regKey.DeleteSubKeyTree("")
             regKey.Close()
@@ -88,9 +88,7 @@ Public Class Form1
                 MsgShow("XMLファイルが正常に読み取れないため、既定値を使用します。")
             End Try
         Else
-            Dim MsgTxt As String
-            MsgTxt = "XMLファイルが正常に読み取れないため、既定値を使用します。"
-            MsgShow(MsgTxt)
+            MsgShow("XMLファイルが正常に読み取れないため、既定値を使用します。")
         End If
     End Sub
     '毎回保存用のXML
